@@ -1,6 +1,9 @@
 Imports System.IO
 Imports System.Reflection
 
+' Windows Forms under Mono is driven from one test at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' One test a job of the program, driven through its main window as a user would.
 ''' </summary>
