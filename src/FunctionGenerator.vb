@@ -28,6 +28,7 @@ Public Class FunctionGenerator
     End Property
 
     Private Function PosLimiter(ByVal value As Double) As Double
+        If Me.optSquare.Checked Then value = SquareWave(value)
         Return Math.Max(value, 0)
     End Function
     ''' <summary>
@@ -65,24 +66,26 @@ Public Class FunctionGenerator
 
 
     ''' <summary>
-    ''' PostProc holds one delegate, so this replaces the square-wave setting and unchecking clears
-    ''' it.
+    ''' PostProc holds one delegate, so PosLimiter squares first when Square is selected, and
+    ''' unchecking goes back to the selected shape.
     ''' </summary>
     Private Sub chkPulse_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkPulse.CheckedChanged
         If Me.chkPulse.Checked Then
             Me.MainOut.PostProc = AddressOf PosLimiter
         Else
-            Me.MainOut.PostProc = Nothing
+            optSquare_CheckedChanged(sender, e)
         End If
 
     End Sub
 
     ''' <summary>
     ''' CheckedChanged fires on both check and uncheck, so selecting Sine clears PostProc through
-    ''' the Else branch.
+    ''' the Else branch, unless Positive Only is on.
     ''' </summary>
     Private Sub optSquare_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optSquare.CheckedChanged
-        If Me.optSquare.Checked Then
+        If Me.chkPulse.Checked Then
+            Me.MainOut.PostProc = AddressOf PosLimiter
+        ElseIf Me.optSquare.Checked Then
             Me.MainOut.PostProc = AddressOf SquareWave
         Else
             Me.MainOut.PostProc = Nothing

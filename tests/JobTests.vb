@@ -115,8 +115,12 @@ Public Class JobTests
         Dim wave As WaveGenerator = gen.MainOut
         gen.chkPulse.Checked = True
         Assert.Equal(0, wave.GetDisplacement(0, wave.WaveLength * 3 / 4))
+        ' Changing the shape keeps the limit, and unchecking keeps the square.
+        gen.optSquare.Checked = True
+        Assert.Equal(0, wave.GetDisplacement(0, wave.WaveLength * 3 / 4))
         gen.chkPulse.Checked = False
         Assert.Equal(-wave.Amplitude, wave.GetDisplacement(0, wave.WaveLength * 3 / 4), 12)
+        Assert.Equal(wave.Amplitude, wave.GetDisplacement(0, wave.WaveLength / 12), 12)
     End Sub
 
     <Fact>

@@ -37,14 +37,14 @@ Public Class RuleTests
     End Sub
 
     <Fact>
-    Public Sub SquareCountsZeroAsPositiveAndPositiveOnlyKeepsPositives()
+    Public Sub SquareCountsZeroAsPositiveAndPositiveOnlyLimitsTheSquare()
         Using gen As New FunctionGenerator()
             gen.MainOut.Amplitude = 3
             gen.optSquare.Checked = True
             Assert.Equal(3, gen.MainOut.PostProc(0))
             Assert.Equal(-3, gen.MainOut.PostProc(-0.001))
             gen.chkPulse.Checked = True
-            Assert.Equal(0.7, gen.MainOut.PostProc(0.7))
+            Assert.Equal(3, gen.MainOut.PostProc(0.7))
             Assert.Equal(0, gen.MainOut.PostProc(-0.7))
         End Using
     End Sub
