@@ -45,9 +45,9 @@ Public Class WaveView
 
         Dim g As Graphics = e.Graphics
 
-        Dim centerY As Double = e.ClipRectangle.Height / 2
+        Dim centerY As Double = Me.ClientRectangle.Height / 2
 
-        Dim centerX As Double = e.ClipRectangle.Width / 2
+        Dim centerX As Double = Me.ClientRectangle.Width / 2
 
         Dim centerD As Double = Converter.PixelsToMeters(centerY)
 
@@ -68,7 +68,7 @@ Public Class WaveView
 
         Using pen2
 
-            g.DrawLine(pen, 0, CInt(centerY), e.ClipRectangle.Width, CInt(centerY))
+            g.DrawLine(pen, 0, CInt(centerY), Me.ClientRectangle.Width, CInt(centerY))
             Dim j As Integer = -1
             ' Ticks every 10 px out from the centre; every fifth tick, counting the centre, is 10
             ' px long instead of 5, e.g. at r = 0, 50, 100.
@@ -82,7 +82,7 @@ Public Class WaveView
                 g.DrawLine(pen, CInt(centerX) - r, CInt(centerY) - i, CInt(centerX) - r, CInt(centerY) + i)
             Next
             j = -1
-            g.DrawLine(pen, CInt(centerX), 0, CInt(centerX), e.ClipRectangle.Height)
+            g.DrawLine(pen, CInt(centerX), 0, CInt(centerX), Me.ClientRectangle.Height)
             For r As Integer = 0 To centerY Step 10
                 j += 1
                 Dim i As Integer = 5
@@ -94,10 +94,10 @@ Public Class WaveView
             Next
             pen.Dispose()
 
-            For x As Integer = 0 To e.ClipRectangle.Width Step resolution
+            For x As Integer = 0 To Me.ClientRectangle.Width Step resolution
                 Dim x2Meters As Double = Converter.PixelsToMeters(x)
                 Dim combinedDisplacement As Double = 0.0
-                For Each Wave In Waves
+                For Each Wave As WaveGenerator In Waves
 
                     ' Negated because screen Y grows downward, so a positive displacement plots
                     ' above the axis.

@@ -63,7 +63,7 @@ Public Class JobTests
         main.Dispose()
         Assert.True(form.WaveView1.tmrAnimate.Enabled)
         Using bmp As Bitmap = Render()
-            Assert.NotEqual(bmp.GetPixel(5, 5), bmp.GetPixel(bmp.Width \ 2, 5))
+            Assert.NotEqual(bmp.GetPixel(5, 5), bmp.GetPixel(form.WaveView1.ClientSize.Width \ 2, 5))
         End Using
     End Sub
 
