@@ -35,7 +35,7 @@ Public Class FunctionGenerator
     ''' Zero counts as positive, so it maps to +Amplitude.
     ''' </summary>
     Private Function SquareWave(ByVal value As Double) As Double
-        If value >= 0 Then Return 1 * MainOut.Amplitude Else Return -1 * MainOut.Amplitude
+        If value >= 0 Then Return MainOut.Amplitude Else Return -MainOut.Amplitude
     End Function
 
     Private Sub tbFreq_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbFreq.Scroll

@@ -198,7 +198,7 @@ Public Class WaveGenerator
         ' Crests travel toward decreasing x when k and w have the same sign. A negative wavelength
         ' or frequency reverses the direction. The raw value always lies within plus or minus the
         ' absolute amplitude.
-        res = Amplitude * Math.Sin(k * (xInMeters) + w * time + Phase)
+        res = Amplitude * Math.Sin(k * xInMeters + w * time + Phase)
         ' PostProc receives the value after amplitude scaling. When it is Nothing, the raw value
         ' is returned.
         If PostProc IsNot Nothing Then
